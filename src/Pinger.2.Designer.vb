@@ -1,0 +1,4 @@
+Partial Class Pinger
+    Inherits System.Windows.Forms.Form
+
+End Class
