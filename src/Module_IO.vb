@@ -32,7 +32,7 @@ Module Module_IO
 
             For Each var In resource.Dictionary()
 
-                writer.Write(var.Key & "=" & var.Value)
+                writer.WriteLine(var.Key & "=" & var.Value)
             Next
 
             writer.Dispose()

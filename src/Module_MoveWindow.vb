@@ -6,7 +6,7 @@ Module Module_MoveWindow
     Public Const HT_CAPTION As Integer = &H2
 
     Declare Function SendMessage Lib "User32.dll" Alias "SendMessageA" _
-(ByVal hwnd As Integer, _
+(ByVal hwnd As IntPtr, _
 ByVal wMsg As Integer, _
 ByVal wParam As Integer, _
 ByVal lParam As Integer) As Integer

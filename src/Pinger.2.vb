@@ -6,9 +6,8 @@ Partial Public Class Pinger
     End Sub
 
     Private Sub kbHook_KeyUp(ByVal Key As System.Windows.Forms.Keys) Handles _kbHook.KeyUp
-        _showButtons = Not _showButtons
-
         If Key = Windows.Forms.Keys.F3 Then
+            _showButtons = Not _showButtons
             If _showButtons Then
                 Button_Transparent.Show()
                 Button_Hide.Show()
@@ -44,7 +43,9 @@ Partial Public Class Pinger
         Return Mid(versionFile, start, 7)
     End Function
 
-    Private Sub Pinger_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Pinger_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        ' Under Mono, the new window handle that a change of ShowInTaskbar makes raises Load again.
+        If _graphics IsNot Nothing Then Exit Sub
         Fonts_Initialize()
 
         ' Catches the location of the labels in the designer
@@ -74,24 +75,25 @@ Partial Public Class Pinger
         ' Handles TransparentBackGround
         Me.SetStyle(ControlStyles.SupportsTransparentBackColor, True)
 
-        _pingValueListCapacity = Mode_NumberPings_NumericUpDown.Value
-
         ' _bmp must already be assigned here, and everything drawn through _graphics lands in that
         ' bitmap.
         _graphics = Graphics.FromImage(_bmp)
 
         _resource.CreateDefaultResources()
+        _resource.SetConfigSetting("UpdateURL", urlDownloadVersion)
         _resource.ReadConfigFile()
+        urlDownloadVersion = _resource.GetConfigSetting("UpdateURL")
 
         ' Settings are loaded only after the config file has been read.
         Settings_Load()
+        _pingValueListCapacity = Mode_NumberPings_NumericUpDown.Value
         UpdateAvailable_Show()
     End Sub
 
     Private Sub ServerIPNames_Load()
         Dim valueString As Object
-        valueString = _resource.GetConfigSetting("")
-        valueString = Split(valueString, "")
+        valueString = _resource.GetConfigSetting("ServerIPNames")
+        valueString = Split(valueString, SplitCharacter_ServerNames)
 
         ' Entries alternate between two values, so each pass takes one pair: with four entries, i
         ' is 1 and 3, giving the pairs (0,1) and (2,3).
@@ -100,5 +102,25 @@ Partial Public Class Pinger
             ' strings.
             _serverIPName.Add(New String(1) {valueString(CInt(i - 1)), valueString(CInt(i))})
         Next
+    End Sub
+
+    ''' <summary>
+    ''' The graph's bitmap is as tall and as wide as the primary screen, so a window resized up to
+    ''' the screen is drawn over in full.
+    ''' </summary>
+    Private Sub ScreenHeight_Generate()
+        _bmp = New Bitmap(_bmp.Width, Screen.PrimaryScreen.Bounds.Height)
+    End Sub
+
+    Private Sub ScreenWidth_Generate()
+        _bmp = New Bitmap(Screen.PrimaryScreen.Bounds.Width, _bmp.Height)
+    End Sub
+
+    ''' <summary>
+    ''' Brings the window to the foreground; startButton says whether the press came from
+    ''' Button_Start.
+    ''' </summary>
+    Private Sub Foreground_Set(startButton As Boolean)
+        Activate()
     End Sub
 End Class

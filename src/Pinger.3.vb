@@ -150,14 +150,14 @@ Partial Public Class Pinger
         _resource.SetConfigSetting("ShowStatusArea", StatusArea_Checkbox.Checked)
         _resource.SetConfigSetting("ShowInTaskBar", Taskbar_Checkbox.Checked)
         _resource.SetConfigSetting("TopMost", Topmost_Checkbox.Checked)
-        _resource.SetConfigSetting("ShowLinesOrPoint", Mode_VisualMode_ComboBox.Text)
+        _resource.SetConfigSetting("Mode_VisualMode_ComboBox", Mode_VisualMode_ComboBox.Text)
 
         Module_IO.ConfigFile_Write(_resource)
     End Sub
 
     Private Sub Panel_MouseDown(ByVal sender As Object, _
                             ByVal e As System.Windows.Forms.MouseEventArgs) Handles GhostTabControlLagFree.MouseDown, PictureBox_PingArea.MouseDown, PictureBox_StatusArea.MouseDown, Label_Latest.MouseDown, Label_Lowest.MouseDown, Label_Highest.MouseDown, Label_Average.MouseDown, Top_Label.MouseDown
-        Module_MoveWindow.MoveEvent_Initialize(e, Me.Handle)
+        Module_MoveWindow.MoveEvent_Initialize(e, Me)
     End Sub
 
     ''' <summary>

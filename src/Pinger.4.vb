@@ -183,10 +183,9 @@ Partial Public Class Pinger
     Private Sub Collection_Create(pingValue As Integer)
         _pingValueList.Add(pingValue)
 
-        ' Capacity, not Count, is tested. After Clear sets Capacity to the chosen number, the
-        ' first add beyond it grows the list's Capacity. From then on every add drops the oldest
-        ' value, so the window stays at that length.
-        If _pingValueList.Capacity > _pingValueListCapacity Then
+        ' Once the list holds more than the chosen number, every add drops the oldest value, so
+        ' the window stays at that length.
+        If _pingValueList.Count > _pingValueListCapacity Then
             _pingValueList.RemoveAt(0)
         End If
     End Sub
