@@ -28,6 +28,7 @@ Partial Class Pinger
         Me.ToolTip = New System.Windows.Forms.ToolTip(Me.components)
         Me.ColorDialog = New System.Windows.Forms.ColorDialog()
         Me.NotifyIcon = New System.Windows.Forms.NotifyIcon(Me.components)
+        Me.components.Add(Me.NotifyIcon)
         Me.Top_Label = New System.Windows.Forms.Label()
         Me.InfluenceTopButton_Close = New InfluenceTopButton()
         Me.Button_Hide = New InfluenceTopButton()

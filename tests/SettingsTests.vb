@@ -109,10 +109,10 @@ Public Class SettingsTests
                                         End Sub)
                 serve.Start()
                 reply = "Version=2.0.0.0"
-                Start(page).Dispose()
+                Start(page)
                 Assert.Contains(Balloons, Function(text) text.Contains("2.0.0.0"))
                 reply = "Version=" & My.Application.Info.Version.ToString
-                Start(page).Dispose()
+                Start(page)
                 Assert.Empty(Balloons)
                 server.Stop()
                 Start(page)

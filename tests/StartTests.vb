@@ -25,16 +25,19 @@ Public Class StartTests
                 Dim app As New ClosingApp
                 app.Run(New String() {})
                 Assert.True(app.Pinger.IsDisposed)
+                Assert.True(app.TrayDisposed)
             End Sub)
     End Sub
 
     Friend Class ClosingApp : Inherits My.MyApplication
         Public Pinger As Pinger
+        Public TrayDisposed As Boolean
 
         Protected Overrides Sub OnCreateMainForm()
             MyBase.OnCreateMainForm()
             Pinger = MainForm
             AddHandler Pinger.Shown, Sub() Pinger.InfluenceTopButton_Close.PerformClick()
+            AddHandler Pinger.NotifyIcon.Disposed, Sub() TrayDisposed = True
         End Sub
     End Class
 End Class
