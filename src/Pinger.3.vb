@@ -23,6 +23,12 @@ Partial Public Class Pinger
         ' Maximum.
         Colors_PingQuality_Bad_NumericUpDown.Value = CLng(_resource.GetConfigSetting("Colors_PingQuality_Bad_NumericUpDown"))
 
+        ' Colours come back as R, G and B at indexes 0 to 2, saved by Settings_Write as "R,G,B",
+        ' e.g. "0,128,255". Each part must be 0 to 255 or FromArgb throws.
+        ' The ping-area colour comes before the visual mode, whose change clears the graph in it.
+        Dim CurrentColorPingarea = _resource.GetConfigSettingColor("Colors_Main_PingArea_PictureBox")
+        PingAreaColor_Change(Color.FromArgb(CurrentColorPingarea(0), CurrentColorPingarea(1), CurrentColorPingarea(2)))
+
         'Settings > Mode Options
         Mode_NumberPings_NumericUpDown.Value = CLng(_resource.GetConfigSetting("Mode_NumberPings_NumericUpDown"))
         ' _pingAreaDiff is copied from this control further down, so the control must be set
@@ -33,8 +39,6 @@ Partial Public Class Pinger
         Mode_VisualMode_ComboBox.Text = _resource.GetConfigSetting("Mode_VisualMode_ComboBox")
         PingValues_Size_NumericUpDown.Value = CLng(_resource.GetConfigSetting("PingValues_Size_NumericUpDown"))
 
-        ' Colours come back as R, G and B at indexes 0 to 2, saved by Settings_Write as "R,G,B",
-        ' e.g. "0,128,255". Each part must be 0 to 255 or FromArgb throws.
         Dim CurrentColorGood = _resource.GetConfigSettingColor("Colors_PingQuality_Good_PictureBox")
         Colors_PingQuality_Good_PictureBox.BackColor = Color.FromArgb(CurrentColorGood(0), CurrentColorGood(1), CurrentColorGood(2))
         ColorGood = Color.FromArgb(CurrentColorGood(0), CurrentColorGood(1), CurrentColorGood(2))
@@ -46,9 +50,6 @@ Partial Public Class Pinger
         Dim CurrentColorBad = _resource.GetConfigSettingColor("Colors_PingQuality_Bad_PictureBox")
         Colors_PingQuality_Bad_PictureBox.BackColor = Color.FromArgb(CurrentColorBad(0), CurrentColorBad(1), CurrentColorBad(2))
         ColorBad = Color.FromArgb(CurrentColorBad(0), CurrentColorBad(1), CurrentColorBad(2))
-
-        Dim CurrentColorPingarea = _resource.GetConfigSettingColor("Colors_Main_PingArea_PictureBox")
-        PingAreaColor_Change(Color.FromArgb(CurrentColorPingarea(0), CurrentColorPingarea(1), CurrentColorPingarea(2)))
 
         Dim CurrentColorStatusArea = _resource.GetConfigSettingColor("Colors_Main_PingValues_PictureBox")
         CurrentColorStatusArea = Color.FromArgb(CurrentColorStatusArea(0), CurrentColorStatusArea(1), CurrentColorStatusArea(2))

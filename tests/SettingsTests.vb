@@ -85,6 +85,8 @@ Public Class SettingsTests
                 Assert.Equal({False, False, True, False}, {form.PictureBox_StatusArea.Visible, form.ShowInTaskbar, form.TopMost, form.Label_Latest.Visible})
                 Assert.Equal(New Rectangle(20, 30, 360, 500), form.Bounds)
                 Assert.Equal("Local", form.Main_ComboBox_Server.SelectedItem)
+                form.Button_Start.PerformClick()
+                Assert.Equal(Color.FromArgb(10, 11, 12), Graph(form).GetPixel(Graph(form).Width - 1, 100))
             End Sub)
     End Sub
 
