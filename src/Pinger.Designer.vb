@@ -160,9 +160,9 @@ Partial Class Pinger
         Me.Label_Latest.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.Label_Latest.BackColor = System.Drawing.Color.Transparent
         Me.Label_Latest.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.Label_Latest.Location = New System.Drawing.Point(264, 28)
+        Me.Label_Latest.Location = New System.Drawing.Point(254, 28)
         Me.Label_Latest.Name = "Label_Latest"
-        Me.Label_Latest.Size = New System.Drawing.Size(60, 18)
+        Me.Label_Latest.Size = New System.Drawing.Size(70, 32)
         Me.Label_Latest.Text = "-"
         '
         'Label_Average
@@ -170,9 +170,9 @@ Partial Class Pinger
         Me.Label_Average.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.Label_Average.BackColor = System.Drawing.Color.Transparent
         Me.Label_Average.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.Label_Average.Location = New System.Drawing.Point(264, 46)
+        Me.Label_Average.Location = New System.Drawing.Point(254, 60)
         Me.Label_Average.Name = "Label_Average"
-        Me.Label_Average.Size = New System.Drawing.Size(60, 18)
+        Me.Label_Average.Size = New System.Drawing.Size(70, 32)
         Me.Label_Average.Text = "-"
         '
         'Label_Highest
@@ -180,9 +180,9 @@ Partial Class Pinger
         Me.Label_Highest.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.Label_Highest.BackColor = System.Drawing.Color.Transparent
         Me.Label_Highest.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.Label_Highest.Location = New System.Drawing.Point(264, 64)
+        Me.Label_Highest.Location = New System.Drawing.Point(254, 92)
         Me.Label_Highest.Name = "Label_Highest"
-        Me.Label_Highest.Size = New System.Drawing.Size(60, 18)
+        Me.Label_Highest.Size = New System.Drawing.Size(70, 32)
         Me.Label_Highest.Text = "-"
         '
         'Label_Lowest
@@ -190,9 +190,9 @@ Partial Class Pinger
         Me.Label_Lowest.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.Label_Lowest.BackColor = System.Drawing.Color.Transparent
         Me.Label_Lowest.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.Label_Lowest.Location = New System.Drawing.Point(264, 82)
+        Me.Label_Lowest.Location = New System.Drawing.Point(254, 124)
         Me.Label_Lowest.Name = "Label_Lowest"
-        Me.Label_Lowest.Size = New System.Drawing.Size(60, 18)
+        Me.Label_Lowest.Size = New System.Drawing.Size(70, 32)
         Me.Label_Lowest.Text = "-"
         '
         'PictureBox_PingArea
@@ -618,7 +618,7 @@ Partial Class Pinger
         '
         'PingValues_Size_NumericUpDown
         '
-        Me.PingValues_Size_NumericUpDown.Maximum = 72
+        Me.PingValues_Size_NumericUpDown.Maximum = 18
         Me.PingValues_Size_NumericUpDown.Minimum = 6
         Me.PingValues_Size_NumericUpDown.Value = 10
         Me.PingValues_Size_NumericUpDown.Location = New System.Drawing.Point(200, 30)

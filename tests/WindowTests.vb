@@ -161,8 +161,13 @@ Public Class WindowTests
     Public Sub ValueLabelsTakeTheSizeAndShowOrHide()
         Run(Sub()
                 Dim form = Start()
-                SetNumber(form.PingValues_Size_NumericUpDown, 16)
-                Assert.Equal(16, form.Label_Lowest.Font.Size)
+                SetNumber(form.PingValues_Size_NumericUpDown, form.PingValues_Size_NumericUpDown.Maximum)
+                Assert.Equal(form.PingValues_Size_NumericUpDown.Maximum, form.Label_Lowest.Font.Size)
+                Dim labels = {form.Label_Latest, form.Label_Average, form.Label_Highest, form.Label_Lowest}
+                For i = 0 To 3
+                    Assert.InRange(labels(i).Height, labels(i).PreferredHeight, form.PictureBox_PingArea.Height)
+                    If i > 0 Then Assert.InRange(labels(i).Top, labels(i - 1).Bottom, form.PictureBox_PingArea.Height - labels(i).Height)
+                Next
                 Raise(form.PingValues_Show_Checkbox, "OnClick", EventArgs.Empty)
                 Assert.False(form.Label_Latest.Visible)
                 Raise(form.PingValues_Show_Checkbox, "OnClick", EventArgs.Empty)
