@@ -38,6 +38,7 @@ Partial Public Class Pinger
         ' lines.
         Mode_VisualMode_ComboBox.Text = _resource.GetConfigSetting("Mode_VisualMode_ComboBox")
         PingValues_Size_NumericUpDown.Value = CLng(_resource.GetConfigSetting("PingValues_Size_NumericUpDown"))
+        InfluenceNumericUpDown_PingValues_Click(PingValues_Size_NumericUpDown, EventArgs.Empty)
 
         Dim CurrentColorGood = _resource.GetConfigSettingColor("Colors_PingQuality_Good_PictureBox")
         Colors_PingQuality_Good_PictureBox.BackColor = Color.FromArgb(CurrentColorGood(0), CurrentColorGood(1), CurrentColorGood(2))

@@ -82,6 +82,7 @@ Public Class SettingsTests
                 Assert.Equal("Draw Points", form.Mode_VisualMode_ComboBox.Text)
                 Assert.Equal({Color.FromArgb(1, 2, 3), Color.FromArgb(4, 5, 6), Color.FromArgb(7, 8, 9), Color.FromArgb(10, 11, 12), Color.FromArgb(13, 14, 15)},
                              {form.ColorGood, form.ColorMiddle, form.ColorBad, form.ColorPingarea, form.Label_Latest.ForeColor})
+                Assert.Equal(12, form.Label_Latest.Font.Size)
                 Assert.Equal({False, False, True, False}, {form.PictureBox_StatusArea.Visible, form.ShowInTaskbar, form.TopMost, form.Label_Latest.Visible})
                 Assert.Equal(New Rectangle(20, 30, 360, 500), form.Bounds)
                 Assert.Equal("Local", form.Main_ComboBox_Server.SelectedItem)
