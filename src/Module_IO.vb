@@ -11,6 +11,7 @@ Module Module_IO
         Dim stream1 As New FileStream(logFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
         Dim reader As New StreamReader(stream1)
         Dim allText As String = reader.ReadToEnd()
+        reader.Dispose()
         Dim test As Boolean = allText.Contains(str)
         Return test
     End Function
@@ -53,10 +54,9 @@ Module Module_IO
         Dim Address As String = downloadURL
 
         Dim Client As WebRequest = System.Net.WebRequest.Create(Address)
-        Dim Response As WebResponse = Client.GetResponse
-        Dim Str As New System.IO.StreamReader(Response.GetResponseStream)
-
-        Return Str.ReadToEnd
+        Using Response As WebResponse = Client.GetResponse, Str As New System.IO.StreamReader(Response.GetResponseStream)
+            Return Str.ReadToEnd
+        End Using
     End Function
 #End Region
 

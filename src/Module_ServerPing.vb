@@ -61,8 +61,11 @@ Module Module_ServerPing
             Dim reply As PingReply = e.Reply
 
 
-            Pinger.Ping_Draw(CInt(reply.RoundtripTime))
-            Trayicon3Numbers_Update()
+            ' A reply that timed out or found no host carries no round-trip time, so it is not drawn.
+            If reply.Status = IPStatus.Success Then
+                Pinger.Ping_Draw(CInt(reply.RoundtripTime))
+                Trayicon3Numbers_Update()
+            End If
 
 
             CType(e.UserState, AutoResetEvent).Set()
@@ -113,6 +116,11 @@ Module Module_ServerPing
             ' freed here.
             DestroyIcon(_icon.ToInt32())
         Catch ex As Exception
+        Finally
+            _grap.Dispose()
+            _bitmap.Dispose()
+            _brush.Dispose()
+            _font2.Dispose()
         End Try
     End Sub
 #End Region

@@ -97,7 +97,7 @@ Partial Public Class Pinger
 
         ' Entries alternate between two values, so each pass takes one pair: with four entries, i
         ' is 1 and 3, giving the pairs (0,1) and (2,3).
-        For i As Integer = 1 To valueString.Length Step 2
+        For i As Integer = 1 To valueString.Length - 1 Step 2
             ' String(1) declares an upper bound of 1, so each stored array holds exactly two
             ' strings.
             _serverIPName.Add(New String(1) {valueString(CInt(i - 1)), valueString(CInt(i))})

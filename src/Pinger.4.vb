@@ -130,6 +130,8 @@ Partial Public Class Pinger
         End If
         Dim canvas As Graphics = Graphics.FromImage(PictureBox_StatusArea.BackgroundImage)
         canvas.FillRectangle(leftBrush, New Rectangle(0, 0, PictureBox_StatusArea.Width, PictureBox_StatusArea.Height))
+        canvas.Dispose()
+        leftBrush.Dispose()
         PictureBox_StatusArea.Refresh()
     End Sub
     ''' <summary>
@@ -408,7 +410,9 @@ Public Class Pixel
             ' Erases the previous position with the background colour, then advances and draws in
             ' the new place. Y is ping minus offset, so ping 120 with offset 50 is drawn at row
             ' 70.
-            _graphics.DrawRectangle(New Pen(_backgroundColor), 1 + _counter, _ping - _pingAreaDiff, 1, 1)
+            Using backgroundPen As New Pen(_backgroundColor)
+                _graphics.DrawRectangle(backgroundPen, 1 + _counter, _ping - _pingAreaDiff, 1, 1)
+            End Using
             _counter += 1
             _graphics.DrawRectangle(_pen, 1 + _counter, _ping - _pingAreaDiff, 1, 1)
         End If
@@ -421,11 +425,13 @@ Public Class Pixel
         End If
 
         If running Then
-            ' Same erase, advance and draw order as Point_DrawPoints, but with a line ending at
-            ' (1, ping).
-            _graphics.DrawLine(New Pen(_backgroundColor), 0 + _counter, 0, 1, _ping)
+            ' Same erase, advance and draw order as Point_DrawPoints, but with a line down the
+            ' column from the top to the ping.
+            Using backgroundPen As New Pen(_backgroundColor)
+                _graphics.DrawLine(backgroundPen, 0 + _counter, 0, 0 + _counter, _ping)
+            End Using
             _counter += 1
-            _graphics.DrawLine(_pen, 0 + _counter, 0, 1, _ping)
+            _graphics.DrawLine(_pen, 0 + _counter, 0, 0 + _counter, _ping)
         End If
     End Sub
 

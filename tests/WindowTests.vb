@@ -24,11 +24,10 @@ Public Class WindowTests
     End Function
 
     <Fact>
-    Public Sub StartPingsTheServerDrawsAndStopHaltsIt()
+    Public Sub StartPingsTheServerDrawsRepliesNotTimeoutsAndStopHaltsIt()
         Run(Sub()
-                Dim form = Start("MainSettings_PingEvery_TrackBar=100" & vbLf)
+                Dim form = Drawing("ServerIPNames=127.0.0.1|Local|198.51.100.1|Nobody" & vbLf & "MainSettings_PingEvery_TrackBar=100" & vbLf)
                 Dim icon = form.NotifyIcon.Icon
-                form.Button_Start.PerformClick()
                 WaitFor(Function() Enumerable.Range(0, 40).Any(Function(x) form.ColorGood.Equals(Graph(form).GetPixel(x, 0))))
                 For Each label In {form.Label_Latest, form.Label_Average, form.Label_Highest, form.Label_Lowest}
                     Assert.InRange(CInt(label.Text), 0, 50)
@@ -43,6 +42,15 @@ Public Class WindowTests
                 Dim halted = row()
                 Pump(500)
                 Assert.Equal(halted, row())
+
+                ' 198.51.100.1 is reserved for documentation: its pings time out after 12 s.
+                form.Main_ComboBox_Server.SelectedItem = "Nobody"
+                form.Ping_Draw(100)
+                form.Button_Start.PerformClick()
+                Pump(150)
+                form.Button_Start.PerformClick()
+                Pump(12500)
+                Assert.Equal("100", form.Label_Latest.Text)
             End Sub)
     End Sub
 
@@ -148,7 +156,7 @@ Public Class WindowTests
                 form.Mode_VisualMode_ComboBox.SelectedItem = "Draw Lines"
                 Assert.Equal(form.ColorPingarea, Graph(form).GetPixel(2, 30))
                 Tick(form)
-                Assert.Equal(form.ColorGood, Graph(form).GetPixel(1, 15))
+                Assert.Equal(form.ColorGood, Graph(form).GetPixel(2, 25))
 
                 form.Mode_VisualMode_ComboBox.SelectedItem = "Draw Points"
                 form.Mode_VisualMode_CheckBox.Checked = False
