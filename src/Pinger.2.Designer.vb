@@ -1,4 +1,0 @@
-Partial Class Pinger
-    Inherits System.Windows.Forms.Form
-
-End Class
