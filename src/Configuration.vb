@@ -45,7 +45,7 @@ End Class
 ''' <summary>
 ''' Panel that paints into an off-screen buffer to avoid flicker.
 ''' </summary>
-Public Class DBP : Inherits Panel
+Public Class DoubleBufferedPanel : Inherits Panel
     Sub New()
         DoubleBuffered = True
         ' AllPaintingInWmPaint skips the separate background erase. ResizeRedraw repaints the

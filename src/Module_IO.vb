@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Net
 
 Module Module_IO
-#Region "x"
+#Region "CheckContainingString"
     ''' <summary>
     ''' Returns True if str occurs anywhere in the file. FileShare.ReadWrite lets the file be read
     ''' while another process still has it open for writing.
@@ -54,8 +54,8 @@ Module Module_IO
         Dim Address As String = downloadURL
 
         Dim Client As WebRequest = System.Net.WebRequest.Create(Address)
-        Using Response As WebResponse = Client.GetResponse, Str As New System.IO.StreamReader(Response.GetResponseStream)
-            Return Str.ReadToEnd
+        Using Response As WebResponse = Client.GetResponse, reader As New System.IO.StreamReader(Response.GetResponseStream)
+            Return reader.ReadToEnd
         End Using
     End Function
 #End Region

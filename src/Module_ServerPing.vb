@@ -82,11 +82,11 @@ Module Module_ServerPing
     Private Sub Trayicon3Numbers_Update()
         Dim _pos As Integer = -1
         Try
-            Dim _a = Pinger.Ping_GetAverage()
+            Dim _average = Pinger.Ping_GetAverage()
 
             ' A three-character average such as 120 uses the 9pt bold font. Shorter values such as
             ' 45 use 12pt, drawn 2 pixels lower.
-            If CStr(_a).Length >= 3 Then
+            If CStr(_average).Length >= 3 Then
                 _font = New Font(_pfc.Families(0), 9, FontStyle.Bold, GraphicsUnit.Point)
             Else
                 _pos = 2
@@ -99,16 +99,16 @@ Module Module_ServerPing
         Dim _brush As Brush = New SolidBrush(Color.DarkGray)
         ' 16x16 matches the small tray icon size.
         Dim _bitmap As Bitmap = New Bitmap(16, 16)
-        Dim _grap As Graphics
+        Dim _graphics As Graphics
 
-        _grap = Graphics.FromImage(_bitmap)
+        _graphics = Graphics.FromImage(_bitmap)
 
         Try
-            _grap.Clear(Color.Transparent)
+            _graphics.Clear(Color.Transparent)
 
 
             ' An x of -3 shifts the digits left so three of them fit in 16 pixels.
-            _grap.DrawString(Pinger.Ping_GetAverage(), _font2, _brush, -3, _pos)
+            _graphics.DrawString(Pinger.Ping_GetAverage(), _font2, _brush, -3, _pos)
             Dim _icon As IntPtr = _bitmap.GetHicon()
 
             Pinger.NotifyIcon.Icon = Icon.FromHandle(_icon)
@@ -117,7 +117,7 @@ Module Module_ServerPing
             DestroyIcon(_icon.ToInt32())
         Catch ex As Exception
         Finally
-            _grap.Dispose()
+            _graphics.Dispose()
             _bitmap.Dispose()
             _brush.Dispose()
             _font2.Dispose()

@@ -43,7 +43,7 @@ Partial Public Class Pinger
     ''' <summary>
     ''' Only stores the setting. The ping list is cleared and resized on Click.
     ''' </summary>
-    Private Sub NumericUpDown_Average_ValueChanged(sender As Object, e As EventArgs) Handles Mode_NumberPings_NumericUpDown.MouseDown, Mode_NumberPings_NumericUpDown.MouseEnter
+    Private Sub Mode_NumberPings_NumericUpDown_MouseDown(sender As Object, e As EventArgs) Handles Mode_NumberPings_NumericUpDown.MouseDown, Mode_NumberPings_NumericUpDown.MouseEnter
         _pingValueListCapacity = Mode_NumberPings_NumericUpDown.Value
     End Sub
     Private Sub Mode_PingDiff_NumericUpDown_Click(sender As Object, e As EventArgs) Handles Mode_PingDiff_NumericUpDown.Click
@@ -78,7 +78,7 @@ Partial Public Class Pinger
     Private Sub Mode_VisualMode_ComboBox_TextChanged(sender As Object, e As EventArgs) Handles Mode_VisualMode_ComboBox.TextChanged
         PingArea_Clear()
     End Sub
-    Private Sub InfluenceNumericUpDown_PingValues_Click(sender As Object, e As EventArgs) Handles PingValues_Size_NumericUpDown.Click
+    Private Sub PingValues_Size_NumericUpDown_Click(sender As Object, e As EventArgs) Handles PingValues_Size_NumericUpDown.Click
         Dim fontFamily As FontFamily = Label_Average.Font.FontFamily
         Label_Average.Font = New Font(fontFamily, PingValues_Size_NumericUpDown.Value)
         Label_Highest.Font = New Font(fontFamily, PingValues_Size_NumericUpDown.Value)
@@ -92,13 +92,13 @@ Partial Public Class Pinger
         ' Re-applied on every ping, so a new rate from the track bar takes effect from the next
         ' tick.
         Timer_Ping.Interval = PingInterval
-        ' Must run before the label updates, because Ping_GetHigest and Ping_GetLowest need a
+        ' Must run before the label updates, because Ping_GetHighest and Ping_GetLowest need a
         ' non-empty list.
         Collection_Create(pingValue)
 
         Label_Latest.Text = pingValue
         Label_Average.Text = Ping_GetAverage()
-        Label_Highest.Text = Ping_GetHigest()
+        Label_Highest.Text = Ping_GetHighest()
         Label_Lowest.Text = Ping_GetLowest()
 
         'Latest Ping
@@ -119,9 +119,9 @@ Partial Public Class Pinger
     ''' Arguments are red and green channels, with blue fixed at 0. The left colour comes from the
     ''' latest ping and the right colour from the average.
     ''' </summary>
-    Private Sub Brush_Create(leftLatest, rightLatest, leftAverage, rightAverage)
+    Private Sub Brush_Create(redLatest, greenLatest, redAverage, greenAverage)
         Dim rectf1 As New RectangleF(0.0F, 0.0F, PictureBox_StatusArea.Width, PictureBox_StatusArea.Height)
-        Dim leftBrush As New System.Drawing.Drawing2D.LinearGradientBrush(rectf1, Color.FromArgb(255, leftLatest, rightLatest, 0), Color.FromArgb(255, leftAverage, rightAverage, 0), LinearGradientMode.Horizontal)
+        Dim leftBrush As New System.Drawing.Drawing2D.LinearGradientBrush(rectf1, Color.FromArgb(255, redLatest, greenLatest, 0), Color.FromArgb(255, redAverage, greenAverage, 0), LinearGradientMode.Horizontal)
         leftBrush.GammaCorrection = True
         'backgroundImage
         If PictureBox_StatusArea.BackgroundImage Is Nothing Or _sizeChanged = True Then
@@ -141,7 +141,7 @@ Partial Public Class Pinger
     ''' </summary>
     Private Sub Colors_Check(latest, text)
         Dim a As Integer = text
-        Dim helpValue As Integer
+        Dim red As Integer
         Select Case a
             Case 0 To 300
 
@@ -160,10 +160,10 @@ Partial Public Class Pinger
                 End If
 
                 'Left side of the status array, they need different values
-                helpValue = 255 - a
+                red = 255 - a
                 'Make sure if ping is between 0 to Color_PingQuality_Good_NumericUpDown it's flat green.
-                If helpValue < 0 Then
-                    helpValue = 0
+                If red < 0 Then
+                    red = 0
                 End If
 
                 'LeftBrushLeftColor1 then LeftBrushRightColor1 / LeftBrushLeftColor2 then LeftBrushRightColor2, left side
@@ -171,16 +171,16 @@ Partial Public Class Pinger
                     ' Slots 0/1 are red/green for the latest ping and slots 2/3 for the average.
                     ' Brush_Create reads all four, so the slots not updated here keep their
                     ' earlier values.
-                    _helpArray(0) = helpValue
-                    _helpArray(1) = a
+                    _gradientChannels(0) = red
+                    _gradientChannels(1) = a
                 Else
-                    _helpArray(2) = helpValue
-                    _helpArray(3) = a
+                    _gradientChannels(2) = red
+                    _gradientChannels(3) = a
                 End If
 
         End Select
 
-        Brush_Create(_helpArray(0), _helpArray(1), _helpArray(2), _helpArray(3))
+        Brush_Create(_gradientChannels(0), _gradientChannels(1), _gradientChannels(2), _gradientChannels(3))
     End Sub
     Private Sub Collection_Create(pingValue As Integer)
         _pingValueList.Add(pingValue)
@@ -193,20 +193,20 @@ Partial Public Class Pinger
     End Sub
     Public Function Ping_GetAverage() As Integer
         Try
-            Dim pingValues As Integer
+            Dim sum As Integer
             Dim mb() As Integer = _pingValueList.ToArray
             For Each entry As Integer In mb
-                pingValues += entry
+                sum += entry
             Next
             ' For an empty list 0 / 0 gives NaN, and converting that to Integer throws, so the
             ' catch returns 0. A sum that overflows Integer also lands there. Rounding is half to
             ' even, so 10 and 11 average to 10.
-            Return pingValues / _pingValueList.Count
+            Return sum / _pingValueList.Count
         Catch ex As Exception
             Return 0
         End Try
     End Function
-    Private Function Ping_GetHigest() As Integer
+    Private Function Ping_GetHighest() As Integer
         ' Max and Min throw on an empty list. Ping_Draw adds the new value before calling them, so
         ' there they always see at least one entry.
         Return _pingValueList.Max()
@@ -329,9 +329,9 @@ Partial Public Class Pinger
         Me.TopMost = True
     End Sub
     ''' <summary>
-    ''' Bound to single clicks. Each click flips the form between shown and hidden.
+    ''' Each click flips the form between shown and hidden.
     ''' </summary>
-    Private Sub NotifyIcon_MouseDoubleClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles NotifyIcon.MouseClick
+    Private Sub NotifyIcon_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles NotifyIcon.MouseClick
         _show = Not _show
         If _show Then
             Me.WindowState = FormWindowState.Normal

@@ -38,7 +38,7 @@ Partial Public Class Pinger
         ' lines.
         Mode_VisualMode_ComboBox.Text = _resource.GetConfigSetting("Mode_VisualMode_ComboBox")
         PingValues_Size_NumericUpDown.Value = CLng(_resource.GetConfigSetting("PingValues_Size_NumericUpDown"))
-        InfluenceNumericUpDown_PingValues_Click(PingValues_Size_NumericUpDown, EventArgs.Empty)
+        PingValues_Size_NumericUpDown_Click(PingValues_Size_NumericUpDown, EventArgs.Empty)
 
         Dim CurrentColorGood = _resource.GetConfigSettingColor("Colors_PingQuality_Good_PictureBox")
         Colors_PingQuality_Good_PictureBox.BackColor = Color.FromArgb(CurrentColorGood(0), CurrentColorGood(1), CurrentColorGood(2))
@@ -52,16 +52,16 @@ Partial Public Class Pinger
         Colors_PingQuality_Bad_PictureBox.BackColor = Color.FromArgb(CurrentColorBad(0), CurrentColorBad(1), CurrentColorBad(2))
         ColorBad = Color.FromArgb(CurrentColorBad(0), CurrentColorBad(1), CurrentColorBad(2))
 
-        Dim CurrentColorStatusArea = _resource.GetConfigSettingColor("Colors_Main_PingValues_PictureBox")
-        CurrentColorStatusArea = Color.FromArgb(CurrentColorStatusArea(0), CurrentColorStatusArea(1), CurrentColorStatusArea(2))
+        Dim CurrentColorPingValues = _resource.GetConfigSettingColor("Colors_Main_PingValues_PictureBox")
+        CurrentColorPingValues = Color.FromArgb(CurrentColorPingValues(0), CurrentColorPingValues(1), CurrentColorPingValues(2))
 
         ' The labels use this colour as text colour. The picture box copy is what Settings_Write
         ' saves.
-        Colors_Main_PingValues_PictureBox.BackColor = Color.FromArgb(CurrentColorStatusArea.R, CurrentColorStatusArea.G, CurrentColorStatusArea.B)
-        Label_Average.ForeColor = CurrentColorStatusArea
-        Label_Highest.ForeColor = CurrentColorStatusArea
-        Label_Latest.ForeColor = CurrentColorStatusArea
-        Label_Lowest.ForeColor = CurrentColorStatusArea
+        Colors_Main_PingValues_PictureBox.BackColor = Color.FromArgb(CurrentColorPingValues.R, CurrentColorPingValues.G, CurrentColorPingValues.B)
+        Label_Average.ForeColor = CurrentColorPingValues
+        Label_Highest.ForeColor = CurrentColorPingValues
+        Label_Latest.ForeColor = CurrentColorPingValues
+        Label_Lowest.ForeColor = CurrentColorPingValues
 
         'Settings > Main Settings
         MainSettings_PingEvery_TrackBar.Value = _resource.GetConfigSetting("MainSettings_PingEvery_TrackBar")
@@ -219,11 +219,11 @@ Partial Public Class Pinger
 
         ' Each add appends separator, IP, separator, name, so the stored string alternates IP and
         ' name.
-        Dim S = _resource.GetConfigSetting("ServerIPNames") & SplitCharacter_ServerNames & MainSettings_ServerIP_Textbox.Text & _
+        Dim serverIPNames = _resource.GetConfigSetting("ServerIPNames") & SplitCharacter_ServerNames & MainSettings_ServerIP_Textbox.Text & _
         SplitCharacter_ServerNames & MainSettings_ServerName_Textbox.Text
 
         'set selected server, currently pinging server and new added name to combos
-        _resource.SetConfigSetting("ServerIPNames", S)
+        _resource.SetConfigSetting("ServerIPNames", serverIPNames)
         _resource.SetConfigSetting("Main_ComboBox_Server", MainSettings_ServerName_Textbox.Text)
         Main_ComboBox_Server.SelectedItem = MainSettings_ServerName_Textbox.Text
 

@@ -45,7 +45,7 @@ Partial Public Class Pinger
     ''' <summary>
     ''' Upper bound 3 gives four elements, indices 0 to 3.
     ''' </summary>
-    Dim _helpArray As Integer() = New Integer(3) {}
+    Dim _gradientChannels As Integer() = New Integer(3) {}
 
     'Size changes
     Dim _sizeChanged As Boolean
