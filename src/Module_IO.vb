@@ -12,8 +12,7 @@ Module Module_IO
         Dim reader As New StreamReader(stream1)
         Dim allText As String = reader.ReadToEnd()
         reader.Dispose()
-        Dim test As Boolean = allText.Contains(str)
-        Return test
+        Return allText.Contains(str)
     End Function
 #End Region
 #Region "ConfigFile_Write"
@@ -51,9 +50,7 @@ Module Module_IO
     ''' caller.
     ''' </summary>
     Function DownloadString_Get(downloadURL As String) As String
-        Dim Address As String = downloadURL
-
-        Dim Client As WebRequest = System.Net.WebRequest.Create(Address)
+        Dim Client As WebRequest = System.Net.WebRequest.Create(downloadURL)
         Using Response As WebResponse = Client.GetResponse, reader As New System.IO.StreamReader(Response.GetResponseStream)
             Return reader.ReadToEnd
         End Using

@@ -30,7 +30,7 @@ Module Module_ServerPing
 
             AddHandler pingSender.PingCompleted, AddressOf Ping_CompletedCallback
 
-            Dim data As [String] = "LPC"
+            Dim data As String = "LPC"
             Dim buffer As Byte() = System.Text.Encoding.ASCII.GetBytes(data)
 
             ' A timeout of 12000 ms; PingOptions sets TTL 64 and forbids fragmentation.

@@ -194,8 +194,7 @@ Partial Public Class Pinger
     Public Function Ping_GetAverage() As Integer
         Try
             Dim sum As Integer
-            Dim mb() As Integer = _pingValueList.ToArray
-            For Each entry As Integer In mb
+            For Each entry As Integer In _pingValueList
                 sum += entry
             Next
             ' For an empty list 0 / 0 gives NaN, and converting that to Integer throws, so the
@@ -314,11 +313,11 @@ Partial Public Class Pinger
         _running = Not _running
         If _running Then
             Button_Start.Text = "Stop"
-            Me.Text = ("Running")
+            Me.Text = "Running"
         Else
             NotifyIcon.Icon = My.Resources.LPC
             Button_Start.Text = "Start"
-            Me.Text = ("Ready")
+            Me.Text = "Ready"
         End If
         ' The timer is started in both branches.
         Timer_Ping.Start()

@@ -173,10 +173,7 @@ Partial Public Class Pinger
             'collect and remove all pixels that have been expired
             Dim terminatedPixel As New List(Of Pixel)
 
-            Dim BreakPoint As Integer = 0S
-
             For Each currentPixel In _listPixels
-                BreakPoint += 1S
                 If Visible And Mode_VisualMode_CheckBox.Checked Then
                     If Mode_VisualMode_ComboBox.Text = "Draw Points" Then
                         currentPixel.Point_DrawPoints()

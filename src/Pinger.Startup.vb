@@ -100,7 +100,7 @@ Partial Public Class Pinger
         For i As Integer = 1 To valueString.Length - 1 Step 2
             ' String(1) declares an upper bound of 1, so each stored array holds exactly two
             ' strings.
-            _serverIPName.Add(New String(1) {valueString(CInt(i - 1)), valueString(CInt(i))})
+            _serverIPName.Add(New String(1) {valueString(i - 1), valueString(i)})
         Next
     End Sub
 
